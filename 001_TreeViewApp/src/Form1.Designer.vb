@@ -1,0 +1,120 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class Form1
+    Inherits System.Windows.Forms.Form
+
+    'フォームがコンポーネントの一覧をクリーンアップするために dispose をオーバーライドします。
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        If disposing Then
+            If Not (components Is Nothing) Then
+                components.Dispose()
+            End If
+        End If
+        MyBase.Dispose(disposing)
+    End Sub
+
+    'Windows フォーム デザイナで必要です。
+    Private components As System.ComponentModel.IContainer
+
+    'メモ: 以下のプロシージャは Windows フォーム デザイナで必要です。
+    'Windows フォーム デザイナを使用して変更してください。  
+    'コード エディタを使用して変更しないでください。
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Me.components = New System.ComponentModel.Container
+        Dim General_0 As New System.Windows.Forms.TreeNode("Color構造体メンバ一覧", 3, 1)
+        Dim General_7 As New System.Windows.Forms.TreeNode("タマヒヨ倶楽部第1回", New System.Windows.Forms.TreeNode() {General_0})
+        Dim General_1 As New System.Windows.Forms.TreeNode("タマヒヨ倶楽部第2回")
+        Dim General_2 As New System.Windows.Forms.TreeNode("タマヒヨ倶楽部第3回")
+        Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(Form1))
+        Me.TreeView1 = New System.Windows.Forms.TreeView
+        Me.ImageList1 = New System.Windows.Forms.ImageList(Me.components)
+        Me.RichTextBox1 = New System.Windows.Forms.RichTextBox
+        Me.ContextMenuStrip1 = New System.Windows.Forms.ContextMenuStrip(Me.components)
+        Me.上書き保存ToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.Splitter1 = New System.Windows.Forms.Splitter
+        Me.ContextMenuStrip1.SuspendLayout()
+        Me.SuspendLayout()
+        '
+        'TreeView1
+        '
+        Me.TreeView1.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.TreeView1.ImageIndex = 2
+        Me.TreeView1.ImageList = Me.ImageList1
+        Me.TreeView1.Location = New System.Drawing.Point(0, 0)
+        Me.TreeView1.Name = "TreeView1"
+        General_0.ImageIndex = 3
+        General_0.Name = ""
+        General_0.SelectedImageIndex = 1
+        General_0.Text = "Color構造体メンバ一覧"
+        General_7.Name = ""
+        General_7.Text = "タマヒヨ倶楽部第1回"
+        General_1.Name = ""
+        General_1.Text = "タマヒヨ倶楽部第2回"
+        General_2.Name = ""
+        General_2.Text = "タマヒヨ倶楽部第3回"
+        Me.TreeView1.Nodes.AddRange(New System.Windows.Forms.TreeNode() {General_7, General_1, General_2})
+        Me.TreeView1.SelectedImageIndex = 0
+        Me.TreeView1.Size = New System.Drawing.Size(456, 332)
+        Me.TreeView1.TabIndex = 0
+        '
+        'ImageList1
+        '
+        Me.ImageList1.ImageStream = CType(resources.GetObject("ImageList1.ImageStream"), System.Windows.Forms.ImageListStreamer)
+        Me.ImageList1.TransparentColor = System.Drawing.Color.Transparent
+        Me.ImageList1.Images.SetKeyName(0, "")
+        Me.ImageList1.Images.SetKeyName(1, "")
+        Me.ImageList1.Images.SetKeyName(2, "")
+        Me.ImageList1.Images.SetKeyName(3, "")
+        '
+        'RichTextBox1
+        '
+        Me.RichTextBox1.ContextMenuStrip = Me.ContextMenuStrip1
+        Me.RichTextBox1.Dock = System.Windows.Forms.DockStyle.Right
+        Me.RichTextBox1.Location = New System.Drawing.Point(207, 0)
+        Me.RichTextBox1.Name = "RichTextBox1"
+        Me.RichTextBox1.Size = New System.Drawing.Size(249, 332)
+        Me.RichTextBox1.TabIndex = 1
+        Me.RichTextBox1.Text = "RichTextBox1"
+        '
+        'ContextMenuStrip1
+        '
+        Me.ContextMenuStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.上書き保存ToolStripMenuItem})
+        Me.ContextMenuStrip1.Name = "ContextMenuStrip1"
+        Me.ContextMenuStrip1.Size = New System.Drawing.Size(128, 26)
+        '
+        '上書き保存ToolStripMenuItem
+        '
+        Me.上書き保存ToolStripMenuItem.Name = "上書き保存ToolStripMenuItem"
+        Me.上書き保存ToolStripMenuItem.Size = New System.Drawing.Size(127, 22)
+        Me.上書き保存ToolStripMenuItem.Text = "上書き保存"
+        '
+        'Splitter1
+        '
+        Me.Splitter1.Dock = System.Windows.Forms.DockStyle.Right
+        Me.Splitter1.Location = New System.Drawing.Point(204, 0)
+        Me.Splitter1.Name = "Splitter1"
+        Me.Splitter1.Size = New System.Drawing.Size(3, 332)
+        Me.Splitter1.TabIndex = 2
+        Me.Splitter1.TabStop = False
+        '
+        'Form1
+        '
+        Me.AutoScaleBaseSize = New System.Drawing.Size(5, 12)
+        Me.ClientSize = New System.Drawing.Size(456, 332)
+        Me.Controls.Add(Me.Splitter1)
+        Me.Controls.Add(Me.RichTextBox1)
+        Me.Controls.Add(Me.TreeView1)
+        Me.Name = "Form1"
+        Me.Text = "Form1"
+        Me.ContextMenuStrip1.ResumeLayout(False)
+        Me.ResumeLayout(False)
+
+    End Sub
+    Friend WithEvents TreeView1 As System.Windows.Forms.TreeView
+    Friend WithEvents RichTextBox1 As System.Windows.Forms.RichTextBox
+    Friend WithEvents Splitter1 As System.Windows.Forms.Splitter
+    Friend WithEvents ContextMenuStrip1 As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents 上書き保存ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ImageList1 As System.Windows.Forms.ImageList
+
+End Class

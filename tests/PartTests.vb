@@ -49,7 +49,7 @@ Public Class PartTests
 
     <Fact>
     Public Sub TextureButtonPaintsHelloWithTheBitmap()
-        Lessons.InFreshFolder()
+        Lessons.FreshFolder()
         Using texture As New Bitmap(8, 8)
             Using g = Graphics.FromImage(texture)
                 g.Clear(Color.Red)

@@ -15,7 +15,7 @@ Public Class TreeViewAppTests
             Assert.Equal("Color構造体メンバ一覧", nodes(0).Nodes(0).Text)
             Assert.Equal(4, Tree(form).ImageList.Images.Count)
             Assert.Equal(New Size(16, 16), Tree(form).ImageList.ImageSize)
-            Assert.Contains(form.Controls("Splitter1"), form.Controls.Cast(Of Control))
+            Assert.IsType(Of Splitter)(form.Controls("Splitter1"))
         End Using
     End Sub
 

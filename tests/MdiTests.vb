@@ -63,14 +63,29 @@ Public Class MdiTests
     <Fact>
     Public Sub SaveWritesTheActiveChildsTextToThePathInItsTitle()
         Lessons.InFreshFolder()
-        Dim txt = Path.GetFullPath("note.txt")
+        Dim txt = Path.GetFullPath("note.txt"), jpg = Path.GetFullPath("photo.jpg")
         File.WriteAllText(txt, "note text")
+        Using picture As New Bitmap(4, 4)
+            picture.Save(jpg, Imaging.ImageFormat.Jpeg)
+        End Using
+        Dim pictureBytes = File.ReadAllBytes(jpg)
         Using form As New MainForm
             form.Show()
             Dim child = OpenThroughMenuEntry(form, txt)
             child.Controls(0).Text = "saved text"
             FileMenu(form)(2).PerformClick()
             Assert.Equal("saved text", File.ReadAllText(txt))
+
+            ' A picture child has no text to save, and with no child there is nothing to save.
+            OpenThroughMenuEntry(form, jpg)
+            FileMenu(form)(2).PerformClick()
+            Assert.Equal(pictureBytes, File.ReadAllBytes(jpg))
+            For Each open In form.MdiChildren
+                open.Close()
+            Next
+            Assert.Null(form.ActiveMdiChild)
+            FileMenu(form)(2).PerformClick()
+            FileMenu(form)(3).PerformClick()
         End Using
     End Sub
 

@@ -124,14 +124,17 @@ Public Class MainForm
 
     Private Sub MenuItem11_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem11.Click
         Dim fname As String
+        ' Only a child whose active control is a RichTextBox has text to save.
+        If TypeOf ActiveMdiChild?.ActiveControl IsNot RichTextBox Then Exit Sub
         fname = ActiveMdiChild.Text
         ' Writes plain text to the path held in the window title, which for opened files is the
-        ' full path set in textview. The active control must be a RichTextBox.
+        ' full path set in textview.
         CType(ActiveMdiChild.ActiveControl, RichTextBox).SaveFile(fname, RichTextBoxStreamType.PlainText)
     End Sub
 
     Private Sub MenuItem12_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem12.Click
         Dim fname As String
+        If TypeOf ActiveMdiChild?.ActiveControl IsNot RichTextBox Then Exit Sub
         With SaveFileDialog1
             .FileName = ActiveMdiChild.Text
             .DefaultExt = "txt"

@@ -72,9 +72,9 @@ Public Class MdiTests
         Using form As New MainForm
             form.Show()
             Dim child = OpenThroughMenuEntry(form, txt)
-            child.Controls(0).Text = "saved text"
+            child.Controls(0).Text = "保存した"
             FileMenu(form)(2).PerformClick()
-            Assert.Equal("saved text", File.ReadAllText(txt))
+            Assert.Equal("保存した", File.ReadAllText(txt))
 
             ' A picture child has no text to save, and with no child there is nothing to save.
             OpenThroughMenuEntry(form, jpg)

@@ -40,9 +40,9 @@ Public Class TreeViewAppTests
         Using form As New TreeViewApp.Form1
             form.Show()
             Tree(form).SelectedNode = Tree(form).Nodes(1)
-            TextBox(form).Text = "edited"
+            TextBox(form).Text = "編集した"
             TextBox(form).ContextMenuStrip.Items(0).PerformClick()
-            Assert.Equal("edited", File.ReadAllText(Lessons.Files(1)))
+            Assert.Equal("編集した", File.ReadAllText(Lessons.Files(1)))
         End Using
     End Sub
 End Class

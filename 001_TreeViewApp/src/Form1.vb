@@ -27,7 +27,9 @@ Partial Public Class Form1
     Private Sub 上書き保存ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 上書き保存ToolStripMenuItem.Click
         ' The title bar text is the save target, so Me.Text must keep holding the path of the
         ' loaded file.
-        RichTextBox1.SaveFile(Me.Text, RichTextBoxStreamType.PlainText)
+        ' Written in the default encoding that LoadFile reads with; SaveFile's PlainText writes
+        ' ASCII under Mono and would turn the Japanese text into "?".
+        IO.File.WriteAllText(Me.Text, RichTextBox1.Text, System.Text.Encoding.Default)
     End Sub
 
     Private Sub ToolTip1_Popup(ByVal sender As System.Object, ByVal e As System.Windows.Forms.PopupEventArgs)

@@ -128,8 +128,9 @@ Public Class MainForm
         If TypeOf ActiveMdiChild?.ActiveControl IsNot RichTextBox Then Exit Sub
         fname = ActiveMdiChild.Text
         ' Writes plain text to the path held in the window title, which for opened files is the
-        ' full path set in textview.
-        CType(ActiveMdiChild.ActiveControl, RichTextBox).SaveFile(fname, RichTextBoxStreamType.PlainText)
+        ' full path set in textview, in the default encoding that LoadFile reads with (SaveFile's
+        ' PlainText writes ASCII under Mono).
+        IO.File.WriteAllText(fname, ActiveMdiChild.ActiveControl.Text, System.Text.Encoding.Default)
     End Sub
 
     Private Sub MenuItem12_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem12.Click
@@ -142,7 +143,7 @@ Public Class MainForm
             .InitialDirectory = "c:\"
             If .ShowDialog = Windows.Forms.DialogResult.OK Then
                 fname = .FileName
-                CType(ActiveMdiChild.ActiveControl, RichTextBox).SaveFile(fname, RichTextBoxStreamType.PlainText)
+                IO.File.WriteAllText(fname, ActiveMdiChild.ActiveControl.Text, System.Text.Encoding.Default)
             End If
         End With
 

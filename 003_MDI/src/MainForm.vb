@@ -127,6 +127,11 @@ Public Class MainForm
         ' Only a child whose active control is a RichTextBox has text to save.
         If TypeOf ActiveMdiChild?.ActiveControl IsNot RichTextBox Then Exit Sub
         fname = ActiveMdiChild.Text
+        ' A new document's title is no path yet, so it is saved through 名前を付けて保存.
+        If fname.StartsWith("新規文書") Then
+            MenuItem12_Click(sender, e)
+            Exit Sub
+        End If
         ' Writes plain text to the path held in the window title, which for opened files is the
         ' full path set in textview, in the default encoding that LoadFile reads with (SaveFile's
         ' PlainText writes ASCII under Mono).

@@ -26,7 +26,8 @@ Partial Public Class Form1
 
     Private Sub 上書き保存ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 上書き保存ToolStripMenuItem.Click
         ' The title bar text is the save target, so Me.Text must keep holding the path of the
-        ' loaded file.
+        ' loaded file; before a node is selected it holds no path.
+        If TreeView1.SelectedNode Is Nothing Then Exit Sub
         ' Written in the default encoding that LoadFile reads with; SaveFile's PlainText writes
         ' ASCII under Mono and would turn the Japanese text into "?".
         IO.File.WriteAllText(Me.Text, RichTextBox1.Text, System.Text.Encoding.Default)

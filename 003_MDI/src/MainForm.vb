@@ -87,6 +87,8 @@ Public Class MainForm
             ' Image.FromFile keeps the file locked while the image is in use.
             .Image = Image.FromFile(Fname)
         End With
+        ' Closing the window releases the image and its file.
+        AddHandler f.FormClosed, AddressOf pic.Image.Dispose
 
         With f
             .MdiParent = Me

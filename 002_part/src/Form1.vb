@@ -73,6 +73,7 @@ Public Class Form1
         Dim Rect1 As New Rectangle(10, 10, 200, 200)
 
         e.Graphics.DrawRectangle(PenBlue, Rect1)
+        PenBlue.Dispose()
     End Sub
 
     Private Sub SolidRect(ByVal e As System.Windows.Forms.PaintEventArgs)
@@ -83,6 +84,8 @@ Public Class Form1
         e.Graphics.FillRectangle(myBrush, Rect1)
         ' The outline is drawn after the fill so the fill does not cover it.
         e.Graphics.DrawRectangle(PenYellow, Rect1)
+        PenYellow.Dispose()
+        myBrush.Dispose()
     End Sub
 
     Private Sub HatchRect(ByVal e As System.Windows.Forms.PaintEventArgs)
@@ -93,6 +96,8 @@ Public Class Form1
 
         e.Graphics.FillRectangle(myBrush, Rect1)
         e.Graphics.DrawRectangle(PenWhite, Rect1)
+        PenWhite.Dispose()
+        myBrush.Dispose()
     End Sub
 
     Private Sub GradRect(ByVal e As System.Windows.Forms.PaintEventArgs)
@@ -111,6 +116,9 @@ Public Class Form1
         e.Graphics.FillRectangle(myBrush2, Rect2)
         e.Graphics.FillRectangle(myBrush, Rect1)
         e.Graphics.DrawRectangle(PenBlack, Rect1)
+        PenBlack.Dispose()
+        myBrush.Dispose()
+        myBrush2.Dispose()
     End Sub
 
     Private Sub TextureString(ByVal e As System.Windows.Forms.PaintEventArgs)
@@ -121,6 +129,9 @@ Public Class Form1
         Dim myBrush As New TextureBrush(myBitmap)
 
         e.Graphics.DrawString("Hello", myFont, myBrush, 250, 10)
+        myBrush.Dispose()
+        myBitmap.Dispose()
+        myFont.Dispose()
     End Sub
 
     Private Sub TextureString2(ByVal e As System.Windows.Forms.PaintEventArgs)
@@ -131,6 +142,9 @@ Public Class Form1
 
         e.Graphics.FillEllipse(myBrush, Rect1)
         e.Graphics.DrawString("Hello", myFont, myBrush, 250, 10)
+        ' The bitmap is PictureBox2's own image and stays with it.
+        myBrush.Dispose()
+        myFont.Dispose()
     End Sub
 
 End Class

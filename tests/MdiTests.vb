@@ -15,6 +15,14 @@ Public Class MdiTests
         Return If(form.MdiChildren.Length > before, form.MdiChildren.Last(), Nothing)
     End Function
 
+    Private Shared Function SavedPicture(name As String) As String
+        Dim jpg = Path.GetFullPath(name)
+        Using picture As New Bitmap(4, 4)
+            picture.Save(jpg, Imaging.ImageFormat.Jpeg)
+        End Using
+        Return jpg
+    End Function
+
     <Fact>
     Public Sub StartShowsTheMenusAndTreeViewAppAsFirstChild()
         Lessons.InFreshFolder()
@@ -42,12 +50,9 @@ Public Class MdiTests
     <Fact>
     Public Sub MenuEntryOpensTextAndPictureFilesByExtension()
         Lessons.InFreshFolder()
-        Dim txt = Path.GetFullPath("note.txt"), jpg = Path.GetFullPath("photo.jpg"), other = Path.GetFullPath("data.csv")
+        Dim txt = Path.GetFullPath("note.txt"), jpg = SavedPicture("photo.jpg"), other = Path.GetFullPath("data.csv")
         File.WriteAllText(txt, "note text")
         File.WriteAllText(other, "a,b")
-        Using picture As New Bitmap(4, 4)
-            picture.Save(jpg, Imaging.ImageFormat.Jpeg)
-        End Using
         Using form As New MainForm
             form.Show()
             Dim child = OpenThroughMenuEntry(form, txt)
@@ -63,11 +68,8 @@ Public Class MdiTests
     <Fact>
     Public Sub SaveWritesTheActiveChildsTextToThePathInItsTitle()
         Lessons.InFreshFolder()
-        Dim txt = Path.GetFullPath("note.txt"), jpg = Path.GetFullPath("photo.jpg")
+        Dim txt = Path.GetFullPath("note.txt"), jpg = SavedPicture("photo.jpg")
         File.WriteAllText(txt, "note text")
-        Using picture As New Bitmap(4, 4)
-            picture.Save(jpg, Imaging.ImageFormat.Jpeg)
-        End Using
         Dim pictureBytes = File.ReadAllBytes(jpg)
         Using form As New MainForm
             form.Show()

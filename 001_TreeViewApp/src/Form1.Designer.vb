@@ -21,10 +21,10 @@ Partial Class Form1
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
         Me.components = New System.ComponentModel.Container
-        Dim General_0 As New System.Windows.Forms.TreeNode("Color構造体メンバ一覧", 3, 1)
-        Dim General_7 As New System.Windows.Forms.TreeNode("タマヒヨ倶楽部第1回", New System.Windows.Forms.TreeNode() {General_0})
-        Dim General_1 As New System.Windows.Forms.TreeNode("タマヒヨ倶楽部第2回")
-        Dim General_2 As New System.Windows.Forms.TreeNode("タマヒヨ倶楽部第3回")
+        Dim TreeNode1 As New System.Windows.Forms.TreeNode("Color構造体メンバ一覧", 3, 1)
+        Dim TreeNode2 As New System.Windows.Forms.TreeNode("タマヒヨ倶楽部第1回", New System.Windows.Forms.TreeNode() {TreeNode1})
+        Dim TreeNode3 As New System.Windows.Forms.TreeNode("タマヒヨ倶楽部第2回")
+        Dim TreeNode4 As New System.Windows.Forms.TreeNode("タマヒヨ倶楽部第3回")
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(Form1))
         Me.TreeView1 = New System.Windows.Forms.TreeView
         Me.ImageList1 = New System.Windows.Forms.ImageList(Me.components)
@@ -42,17 +42,17 @@ Partial Class Form1
         Me.TreeView1.ImageList = Me.ImageList1
         Me.TreeView1.Location = New System.Drawing.Point(0, 0)
         Me.TreeView1.Name = "TreeView1"
-        General_0.ImageIndex = 3
-        General_0.Name = ""
-        General_0.SelectedImageIndex = 1
-        General_0.Text = "Color構造体メンバ一覧"
-        General_7.Name = ""
-        General_7.Text = "タマヒヨ倶楽部第1回"
-        General_1.Name = ""
-        General_1.Text = "タマヒヨ倶楽部第2回"
-        General_2.Name = ""
-        General_2.Text = "タマヒヨ倶楽部第3回"
-        Me.TreeView1.Nodes.AddRange(New System.Windows.Forms.TreeNode() {General_7, General_1, General_2})
+        TreeNode1.ImageIndex = 3
+        TreeNode1.Name = ""
+        TreeNode1.SelectedImageIndex = 1
+        TreeNode1.Text = "Color構造体メンバ一覧"
+        TreeNode2.Name = ""
+        TreeNode2.Text = "タマヒヨ倶楽部第1回"
+        TreeNode3.Name = ""
+        TreeNode3.Text = "タマヒヨ倶楽部第2回"
+        TreeNode4.Name = ""
+        TreeNode4.Text = "タマヒヨ倶楽部第3回"
+        Me.TreeView1.Nodes.AddRange(New System.Windows.Forms.TreeNode() {TreeNode2, TreeNode3, TreeNode4})
         Me.TreeView1.SelectedImageIndex = 0
         Me.TreeView1.Size = New System.Drawing.Size(456, 332)
         Me.TreeView1.TabIndex = 0

@@ -108,7 +108,7 @@ Public Class MainForm
 
     End Sub
 
-    Private Sub MenuItem7_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem7.Click
+    Private Sub MenuItem7_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem7.Click
         LayoutMdi(MdiLayout.Cascade)
     End Sub
 

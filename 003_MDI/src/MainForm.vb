@@ -45,14 +45,14 @@ Public Class MainForm
     End Sub
 
     Private Sub MenuItem3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem3.Click
-        Dim Fname, mimei As String
+        Dim Fname, extension As String
         If OpenFileDialog1.ShowDialog = Windows.Forms.DialogResult.OK Then
             Fname = OpenFileDialog1.FileName
             ' Takes the last three characters of the path, so "C:\a\photo.jpg" gives "jpg". Only
             ' all-lower or all-upper extensions match; any other path opens no window but is still
             ' added to the menu below.
-            mimei = Mid(Fname, Len(Fname) - 2, 3)
-            Select Case mimei
+            extension = Mid(Fname, Len(Fname) - 2, 3)
+            Select Case extension
                 Case "jpg", "JPG"
                     Call imageview(Fname)
                 Case "txt", "TXT"
@@ -168,11 +168,11 @@ Public Class MainForm
 #End Region
 
     Protected Sub addmenu_Click(ByVal sender As Object, ByVal e As System.EventArgs)
-        Dim Fname, mimei As String
+        Dim Fname, extension As String
         ' The menu item's text is the full path added by addmenu.
         Fname = sender.text
-        mimei = Mid(Fname, Len(Fname) - 2, 3)
-        Select Case mimei
+        extension = Mid(Fname, Len(Fname) - 2, 3)
+        Select Case extension
             Case "jpg", "JPG"
                 Call imageview(Fname)
             Case "txt", "TXT"

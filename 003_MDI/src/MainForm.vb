@@ -31,7 +31,7 @@ Public Class MainForm
         Dim txt As New RichTextBox
         ' cnt starts at 1 and is incremented before use, so the first new document is titled
         ' "新規文書2".
-        cnt += CType(1, Byte)
+        cnt += 1
         With txt
             .Dock = DockStyle.Fill
             .ShowSelectionMargin = True
